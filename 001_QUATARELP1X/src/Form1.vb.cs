@@ -1,0 +1,117 @@
+using System;
+using System.Diagnostics;
+using System.IO;
+using System.Net;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using static QUATAREL_P1X.Module1;
+using static Microsoft.VisualBasic.CompilerServices.Conversions;
+
+namespace QUATAREL_P1X
+{
+	public partial class Form1
+	{
+		private int i;
+
+        private void Button1_Click(object sender, EventArgs e)
+        {
+            Close();
+        }
+
+        private void Form1_FormClosing(object sender, FormClosingEventArgs e)
+        {
+            try
+            {
+                if (CheckBox1.Checked & File.Exists($"{GetAppPath()}\\QUATAREL-T7X.exe"))
+                {
+                    _ = Interaction.Shell($"{GetAppPath()}\\QUATAREL-T7X.exe", AppWinStyle.NormalFocus);
+                }
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                ProjectData.ClearProjectError();
+            }
+        }
+
+        private void Form1_Shown(object sender, EventArgs e)
+        {
+            Timer1.Enabled = true;
+            i = 0;
+        }
+
+        private void Timer1_Tick(object sender, EventArgs e)
+        {
+            i = checked(i + 1);
+            if (i == 5)
+            {
+                _ = ListBox1.Items.Add("QUATAREL-T7Xを終了していることを確認して、開始してください。");
+                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                Timer1.Enabled = false;
+                Button2.Enabled = true;
+                Button1.Enabled = true;
+            }
+        }
+
+        private void Button2_Click(object sender, EventArgs e)
+        {
+            if (Environment.OSVersion.Platform != PlatformID.Win32NT && Interaction.MsgBox("自動更新はNT系列のみ可能です。\r\n差分ファイルを開きますか？", MsgBoxStyle.YesNo, "NT系列ではありません。") == MsgBoxResult.Yes)
+            {
+                _ = Interaction.Shell($"explorer.exe {DownloadServer}{DownloadFile}", AppWinStyle.NormalFocus);
+            }
+
+            var wc = new WebClient();
+            Button1.Enabled = false;
+            Button2.Enabled = false;
+
+            try
+            {
+                _ = ListBox1.Items.Add("最新データをダウンロードしています。");
+                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                ListBox1.Refresh();
+                wc.DownloadFile(DownloadServer + DownloadFile, GetAppPath() + "\\dpnxpatch.cab");
+
+                _ = ListBox1.Items.Add("最新データを展開しています。");
+                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                ListBox1.Refresh();
+
+                var psi = new ProcessStartInfo();
+                psi.FileName = "expand.exe";
+                psi.RedirectStandardInput = false;
+                psi.RedirectStandardOutput = true;
+                psi.UseShellExecute = false;
+                psi.CreateNoWindow = true;
+                psi.Arguments = $"\"{GetAppPath()}\\dpnxpatch.cab\" -F:* \"{GetAppPath()}\"";
+                var proc = Process.Start(psi);
+
+                while (proc.StandardOutput.Peek() > -1)
+                {
+                    var line = proc.StandardOutput.ReadLine();
+                    if (Operators.LikeString(line, "*\\*", CompareMethod.Binary))
+                    {
+                        _ = ListBox1.Items.Add(line.Substring(checked(line.LastIndexOf("\\") + 1)));
+                    }
+                }
+                proc.WaitForExit();
+
+                _ = ListBox1.Items.Add("最新版が適用されました。");
+                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                CheckBox1.Checked = true;
+                CheckBox1.Enabled = true;
+            }
+            catch (Exception ex)
+            {
+                ProjectData.SetProjectError(ex);
+                _ = ListBox1.Items.Add("最新版の適用に失敗しました。");
+                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                CheckBox1.Checked = false;
+                Button2.Enabled = true;
+                ProjectData.ClearProjectError();
+            }
+
+            Button1.Enabled = true;
+        }
+
+    }
+}
