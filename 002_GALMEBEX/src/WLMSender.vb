@@ -14,8 +14,8 @@ Module WLMSender
     End Structure
 
     Private Declare Function FindWindow Lib "user32.dll" _
-                      (ByVal lpClassName As String, _
-                       ByVal lpWindowName As String) As IntPtr
+                      (<MarshalAs(UnmanagedType.LPStr)> ByVal lpClassName As String, _
+                       <MarshalAs(UnmanagedType.LPStr)> ByVal lpWindowName As String) As IntPtr
 
     Private Declare Function SendMessage Lib "user32.dll" _
                       (ByVal hWnd As IntPtr, _

@@ -1,0 +1,98 @@
+''' <summary>
+''' The jobs that reach the Windows programs and DLLs, here their stand-ins in stubs/, which record
+''' what they receive in the test's stand-in log.
+''' </summary>
+Public Class CompanionTests
+
+    Private Const Cleared As String = "WM_COPYDATA 1351 \0Music\00\0\0\0\0\0"
+
+    Private Shared Sub CloseThePlayer()
+        Fire(Forms.Form1, "Form1_FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingClearsTheStatusSavesTheSettingsAndTellsT7X()
+        Run(Sub()
+                PlaceT7X()
+                T7XBoot = True
+                CloseThePlayer()
+                Assert.Equal("QUATAREL-SS102", File.ReadLines(Path.Combine(Folder, "dpnxs.ini")).First())
+                WaitUntil(Function() StubLog().Contains("QUATAREL-T7X.exe play"), "play")
+                Assert.Equal(Cleared, StubLog().First())
+                T7XBoot = False
+                CloseThePlayer()
+                WaitUntil(Function() StubLog().Contains("QUATAREL-T7X.exe notbootplay"), "notbootplay")
+                T7XSend = True
+                CloseThePlayer()
+                Pump(500)
+                Assert.Equal(2, StubLog().Count(Function(l) l.StartsWith("QUATAREL-T7X.exe")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ATrackStartShowsItsNameInTheMessenger()
+        Run(Sub()
+                WLMShow = True
+                LoadMusic(Track("status.wav", 5))
+                WaitUntil(Function() StubLog().Contains("WM_COPYDATA 1351 QUATAREL-T7X\0Music\01\0{0}\0QUATAREL-S1X [ status ]\0\0\0"), "S1X")
+                LyricVer = 1
+                LoadMusic(Track("version.wav", 5))
+                WaitUntil(Function() StubLog().Contains("WM_COPYDATA 1351 QUATAREL-T7X\0Music\01\0{0}\0QUATAREL-S160 [ version ]\0\0\0"), "S160")
+                StopBtn()
+                DXPlayer.CurrentPosition = 0
+                DXPStart(Nothing, EventArgs.Empty)
+                Assert.Equal(Cleared, StubLog().Last())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EachLyricLineIsSentWithTheTimeAndTheTrack()
+        Run(Sub()
+                WLMShow = True
+                ShowLyric = True
+                LoadMusic(Track("lyric.wav", 80, "65.00;ラララ"))
+                PlayBtn()
+                DXPlayer.CurrentPosition = 66
+                Fire(Forms.Form1, "LyricTimer_Tick")
+                Assert.Equal("WM_COPYDATA 1351 QUATAREL-T7X\0Music\01\0{0} - {1}\0QUATAREL-S1X ∩(　´Α｀)＜ラララ\01:05 [ lyric ]\0\0", StubLog().Last())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub T7XHearsOfEachNewTrackAndOfEachEndWithRankLink()
+        Run(Sub()
+                PlaceT7X()
+                RankLink = True
+                Dim Song As String = Track("rank.wav", 1)
+                LoadMusic(Song)
+                WaitUntil(Function() StubLog().Contains("QUATAREL-T7X.exe stop"), "stop")
+                WaitUntil(Function() StubLog().Contains("QUATAREL-T7X.exe -nosplash add " & Song), "add")
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheHelpMenuOpensTheManualTheReadmeTheFolderAndTheHomePage()
+        Run(Sub()
+                Forms.Form1.取扱説明書の表示ToolStripMenuItem.PerformClick()
+                Forms.Form1.Readmetxtの表示ToolStripMenuItem.PerformClick()
+                Forms.Form1.DPNXのあるフォルダを開くToolStripMenuItem.PerformClick()
+                Fire(Forms.Form1, "LinkLabel1_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+                WaitUntil(Function() StubLog().Length = 4, "four programs")
+                Assert.Contains("Explorer.exe http://player-home.example/quatarel/readme/", StubLog())
+                Assert.Contains(StubLog(), Function(l) l.StartsWith("notepad.exe ") And l.EndsWith("readme.txt"))
+                Assert.Contains("explorer.exe " & GetAppPath(), StubLog())
+                Assert.Contains("Explorer.exe http://player-home.example/quatarel/", StubLog())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WithTagsOnTheCaptionFallsBackToTheFileName()
+        Run(Sub()
+                ID3 = True
+                LoadMusic(Track("untagged.wav", 2))
+                Assert.Equal("untagged - QUATAREL-S1X", Forms.Form1.Text)
+                Assert.Equal("Filename:untagged" & vbCrLf & "Title:" & vbCrLf & "Artist:", Forms.Form1.Label1.Text)
+            End Sub)
+    End Sub
+
+End Class
