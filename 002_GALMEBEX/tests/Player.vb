@@ -24,7 +24,7 @@ Friend Module Player
             Sub()
                 Host = New Control()
                 Host.CreateControl()
-                Dim Answerer As New Timer With {.Interval = 50, .Enabled = True}
+                Dim Answerer As New Timer With {.Interval = 100, .Enabled = True}
                 AddHandler Answerer.Tick, AddressOf AnswerDialog
                 Ready.Set()
                 Application.Run()
@@ -73,11 +73,25 @@ Friend Module Player
         Next
     End Sub
 
+    Private Seen As Form
+
+    ''' <summary>Answers the newest dialog at the second tick that sees it, once it has settled.</summary>
     Private Sub AnswerDialog(ByVal sender As Object, ByVal e As EventArgs)
         If Answers.Count = 0 Then Exit Sub
-        For Each F As Form In Application.OpenForms
+        For Each F As Form In Application.OpenForms.Cast(Of Form).Reverse()
             If F.GetType().Assembly Is GetType(Form).Assembly AndAlso F.Visible Then
-                F.DialogResult = Answers.Dequeue()
+                If F IsNot Seen Then
+                    Seen = F
+                    Exit Sub
+                End If
+                ' A file dialog takes its file only through its own accept button, which may open
+                ' a box of its own: it is clicked after this tick, so that the box is answered too.
+                If Answers.Peek() = DialogResult.OK AndAlso F.AcceptButton IsNot Nothing Then
+                    Answers.Dequeue()
+                    F.BeginInvoke(New Action(AddressOf F.AcceptButton.PerformClick))
+                Else
+                    F.DialogResult = Answers.Dequeue()
+                End If
                 Exit Sub
             End If
         Next
