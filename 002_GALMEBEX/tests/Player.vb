@@ -63,6 +63,7 @@ Friend Module Player
         WLMShow = False : ShowLyric = False : StopShow = False : LyricVer = 0 : LSON = False : ID3 = False
         Repeat = False : RankLink = False : T7XBoot = False : T7XSend = False : TimeMODE = False : BCMode = False
         WallPaper = "" : WallPaperList.Clear() : LyricScriptArrayList.Clear()
+        LyricSoft = "QUATAREL-S1X " : LyricChr = "[ " : LyricChr2 = " ]" : LyricChr3 = "∩(　´Α｀)＜" : LyricChr4 = " - " : LyricChr5 = " [ " : LyricChr6 = " ]"
         If Not Forms.Form1.Visible Then Forms.Form1.Show()
     End Sub
 
