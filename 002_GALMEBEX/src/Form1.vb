@@ -240,6 +240,12 @@ Partial Public Class Form1
         Process.Start("explorer.exe", GetAppPath())
     End Sub
 
+    '再生曲のフォルダを開く
+    Private Sub 再生曲のフォルダを開くToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 再生曲のフォルダを開くToolStripMenuItem.Click
+        If Filename = "" Then Exit Sub
+        Process.Start("explorer.exe", Path.GetDirectoryName(Filename))
+    End Sub
+
     'ほーむぺー↓
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Process.Start("Explorer.exe", "http://player-home.example/quatarel/")
