@@ -93,6 +93,7 @@ Friend Module Player
                 Else
                     F.DialogResult = Answers.Dequeue()
                 End If
+                Seen = Nothing
                 Exit Sub
             End If
         Next
@@ -137,6 +138,10 @@ Friend Module Player
     Public Sub WriteLines(ByVal FullName As String, ByVal ParamArray Lines As String())
         File.WriteAllLines(FullName, Lines, Text.Encoding.GetEncoding(932))
     End Sub
+
+    Public Function Drop(ByVal ParamArray Files As String()) As DragEventArgs
+        Return New DragEventArgs(New DataObject(DataFormats.FileDrop, Files), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+    End Function
 
     Public Function StubLog() As String()
         Return If(File.Exists(LogFile), File.ReadAllLines(LogFile), New String() {})
