@@ -129,6 +129,29 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
+    Public Sub EscapeClosesThePlayerAndOOpensTheSettings()
+        Run(Sub()
+                ExpectClosing(Sub() Fire(Forms.Form1, "Form1_KeyPress", New KeyPressEventArgs(Chr(27))))
+                KeyboardAct("o"c)
+                Assert.True(Forms.LyricChrCustomize.Visible)
+                Forms.LyricChrCustomize.Close()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheButtonsShowTheirImagesUnderTheMouse()
+        Run(Sub()
+                Fire(Forms.Form1, "CmdPlayBtn_MouseEnter")
+                Fire(Forms.Form1, "CmdStopBtn_MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                Fire(Forms.Form1, "CmdReBtn_MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                Assert.Equal({New Size(36, 37), New Size(18, 18), New Size(24, 24)},
+                             {Forms.Form1.CmdPlayBtn.Image.Size, Forms.Form1.CmdStopBtn.Image.Size, Forms.Form1.CmdReBtn.Image.Size})
+                Fire(Forms.Form1, "CmdPlayBtn_MouseLeave")
+                Assert.Null(Forms.Form1.CmdPlayBtn.Image)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ScriptRulesApplyInOrderOnlyWhenSwitchedOn()
         LyricScriptArrayList.Clear()
         LyricScriptArrayList.AddRange({"a<to>b", "b<to>c"})

@@ -67,6 +67,25 @@ Friend Module Player
         If Not Forms.Form1.Visible Then Forms.Form1.Show()
     End Sub
 
+    ''' <summary>
+    ''' Runs Act, which must close the player, and waits for its closing; the close is then
+    ''' cancelled after the player's own FormClosing handler, as Form1_FormClosed ends the process.
+    ''' </summary>
+    Public Sub ExpectClosing(ByVal Act As Action)
+        Dim Closing As Boolean = False
+        Dim Cancel As FormClosingEventHandler = Sub(sender, e)
+                                                    Closing = True
+                                                    e.Cancel = True
+                                                End Sub
+        AddHandler Forms.Form1.FormClosing, Cancel
+        Try
+            Act()
+            WaitUntil(Function() Closing, "the player closing")
+        Finally
+            RemoveHandler Forms.Form1.FormClosing, Cancel
+        End Try
+    End Sub
+
     ''' <summary>Answers the next message boxes or file dialogs, in order, with these results.</summary>
     Public Sub Answer(ByVal ParamArray Results As DialogResult())
         For Each R As DialogResult In Results

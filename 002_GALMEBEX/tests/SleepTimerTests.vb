@@ -1,36 +1,23 @@
 Public Class SleepTimerTests
 
-    ''' <summary>
-    ''' Starts the countdown with 0 h 0 min, waits for it to close the player, and returns whether the
-    ''' player's closing ran. The close is then cancelled, as Form1_FormClosed would end the process.
-    ''' </summary>
-    Private Shared Function CountDownToClose(ByVal PowerOff As Boolean) As Boolean
-        Dim Closing As Boolean = False
-        Dim Cancel As FormClosingEventHandler = Sub(sender, e)
-                                                    Closing = True
-                                                    e.Cancel = True
-                                                End Sub
-        AddHandler Forms.Form1.FormClosing, Cancel
-        Try
-            Forms.TimerWindow.Show()
-            Forms.TimerWindow.Hour.Text = "0"
-            Forms.TimerWindow.Minute.Text = "0"
-            Forms.TimerWindow.RadioButton1.Checked = PowerOff
-            Forms.TimerWindow.RadioButton2.Checked = Not PowerOff
-            Forms.TimerWindow.Button1.PerformClick()
-            WaitUntil(Function() Closing, "the player closing")
-            Forms.TimerWindow.Button1.PerformClick()
-            Forms.TimerWindow.Close()
-        Finally
-            RemoveHandler Forms.Form1.FormClosing, Cancel
-        End Try
-        Return Closing
-    End Function
+    ''' <summary>Starts the countdown with 0 h 0 min and cancels it once it has closed the player.</summary>
+    Private Shared Sub CountDownToClose(ByVal PowerOff As Boolean)
+        ExpectClosing(Sub()
+                          Forms.TimerWindow.Show()
+                          Forms.TimerWindow.Hour.Text = "0"
+                          Forms.TimerWindow.Minute.Text = "0"
+                          Forms.TimerWindow.RadioButton1.Checked = PowerOff
+                          Forms.TimerWindow.RadioButton2.Checked = Not PowerOff
+                          Forms.TimerWindow.Button1.PerformClick()
+                      End Sub)
+        Forms.TimerWindow.Button1.PerformClick()
+        Forms.TimerWindow.Close()
+    End Sub
 
     <Fact>
     Public Sub TheTimerClosesThePlayerAndAsksForThePowerOff()
         Run(Sub()
-                Assert.True(CountDownToClose(True))
+                CountDownToClose(True)
                 Assert.True(TimerShutDown)
                 Assert.True(File.Exists(Path.Combine(Folder, "dpnxs.ini")))
                 Shutdown.ExitWindows(Shutdown.ShutdownFlag.PowerOff)
@@ -41,7 +28,7 @@ Public Class SleepTimerTests
     <Fact>
     Public Sub PlayerOnlyClosesThePlayerWithoutPowerOff()
         Run(Sub()
-                Assert.True(CountDownToClose(False))
+                CountDownToClose(False)
                 Assert.False(TimerShutDown)
                 Assert.DoesNotContain(StubLog(), Function(l) l.StartsWith("ExitWindowsEx"))
             End Sub)

@@ -32,6 +32,7 @@ Public Class StartTests
                 Assert.True(Repeat)
                 Assert.Equal(Color.Red.ToArgb(), LyricColor1.ToArgb())
                 Assert.Equal("start - QUATAREL-S1X", Forms.Form1.Text)
+                Assert.Equal(New Size(200, 200), Forms.Form1.PictureBox1.Image.Size)
                 WriteLines(Path.Combine(Home, "dpnxs.ini"), Settings("QUATAREL-SS101", "Older "))
                 Dim Lrc As String = Path.Combine(Folder, "words.lrc")
                 WriteLines(Lrc, "1.00;歌", "2.00;詞")

@@ -122,6 +122,7 @@ Public Class StringToolTests
     <Fact>
     Public Sub TheNotepadLoadsFromAndSendsToTheLyricMaker()
         Run(Sub()
+                Forms.Lyric.ListBox1.Items.Clear()
                 Forms.Lyric.ListBox1.Items.AddRange({"1.00;a", "2.00;b"})
                 Dim S As StringTool = Forms.StringTool
                 S.Show()
