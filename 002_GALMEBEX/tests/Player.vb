@@ -39,17 +39,18 @@ Friend Module Player
     Public Sub Run(ByVal Body As Action)
         If Host Is Nothing Then StartUiThread()
         Dim Failure As Exception = Nothing
-        Dim Done As IAsyncResult = Host.BeginInvoke(Sub()
-                        Try
-                            Fresh()
-                            Body()
-                        Catch ex As Exception
-                            Failure = ex
-                        Finally
-                            Answers.Clear()
-                            File.Delete(GetAppPath() & "/QUATAREL-T7X.exe")
-                        End Try
-                    End Sub)
+        Dim Done As IAsyncResult = Host.BeginInvoke(
+            Sub()
+                Try
+                    Fresh()
+                    Body()
+                Catch ex As Exception
+                    Failure = ex
+                Finally
+                    Answers.Clear()
+                    File.Delete(GetAppPath() & "/QUATAREL-T7X.exe")
+                End Try
+            End Sub)
         Assert.True(Done.AsyncWaitHandle.WaitOne(60000), "the test's body did not end within a minute")
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
