@@ -19,6 +19,9 @@ Friend Module Player
     End Property
 
     Private Sub StartUiThread()
+        ' Opens the display on the test's thread first: opened first by another thread, it was
+        ' seen to fail under the test host now and then.
+        Dim Underlined As Boolean = SystemInformation.MenuAccessKeysUnderlined
         Dim Ready As New Threading.ManualResetEvent(False)
         Dim UiThread As New Threading.Thread(
             Sub()
@@ -32,7 +35,7 @@ Friend Module Player
         UiThread.IsBackground = True
         UiThread.SetApartmentState(Threading.ApartmentState.STA)
         UiThread.Start()
-        Ready.WaitOne()
+        Assert.True(Ready.WaitOne(30000), "the UI thread did not start")
         Environment.SetEnvironmentVariable("PATH", Stubs & ":" & Environment.GetEnvironmentVariable("PATH"))
     End Sub
 
