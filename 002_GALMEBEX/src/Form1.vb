@@ -465,6 +465,7 @@ Partial Public Class Form1
 
     'タイマー
     Private Sub おやすみタイマーToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles おやすみタイマーToolStripMenuItem.Click
-        TimerWindow.ShowDialog()
+        ' Modeless: under Mono the player's Close from the timer is ignored while a modal form is open.
+        TimerWindow.Show()
     End Sub
 End Class

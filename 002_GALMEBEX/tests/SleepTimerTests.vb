@@ -1,9 +1,12 @@
 Public Class SleepTimerTests
 
-    ''' <summary>Starts the countdown with 0 h 0 min and cancels it once it has closed the player.</summary>
+    ''' <summary>
+    ''' Opens the timer from the player's menu, starts the countdown with 0 h 0 min and cancels it
+    ''' once it has closed the player.
+    ''' </summary>
     Private Shared Sub CountDownToClose(ByVal PowerOff As Boolean)
         ExpectClosing(Sub()
-                          Forms.TimerWindow.Show()
+                          Forms.Form1.おやすみタイマーToolStripMenuItem.PerformClick()
                           Forms.TimerWindow.Hour.Text = "0"
                           Forms.TimerWindow.Minute.Text = "0"
                           Forms.TimerWindow.RadioButton1.Checked = PowerOff
