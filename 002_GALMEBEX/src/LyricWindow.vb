@@ -57,6 +57,8 @@ Public Class LyricWindow
     End Sub
 
     Private Sub LyricWindow_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        ' Under Mono a resize in this handler throws away what it draws: a size change asks for another paint at its end.
+        Dim OldSize As Size = Me.Size
 
         'アウトライン設定
         Dim gp As New System.Drawing.Drawing2D.GraphicsPath
@@ -108,6 +110,7 @@ Public Class LyricWindow
         e.Graphics.FillPath( _
                             New SolidBrush(LyricColor2), _
                             gp)
+        If Me.Size <> OldSize Then Me.Invalidate()
 
     End Sub
 
