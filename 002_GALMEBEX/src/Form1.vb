@@ -190,6 +190,8 @@ Partial Public Class Form1
         Try
             ' -1 clears the selection, so no line is shown before the first timestamp.
             Num = -1
+            ' Each scan starts without offset, so a "delay:" line moves only the lines below it.
+            LyricDelay = 0
             For i = 0 To LyricList.Items.Count - 1
                 If (LyricList.Items.Item(i).ToString Like "*;*") Then
                     s = LyricList.Items.Item(i).ToString.IndexOf(";")

@@ -125,6 +125,14 @@ Public Class PlaybackTests
                 DXPlayer.CurrentPosition = 1.5
                 Fire(Forms.Form1, "LyricTimer_Tick")
                 Assert.Equal(-1, Forms.Form1.LyricList.SelectedIndex)
+                ' A delay: line in the middle moves only the lines after it, at every tick.
+                LSON = False
+                LoadMusic(Track("middle.wav", 10, "1.00;one", "5.00;two", "delay:2.00", "6.00;three"))
+                For Each Due As Tuple(Of Double, String) In {Tuple.Create(5.0, "two"), Tuple.Create(5.1, "two"), Tuple.Create(7.5, "two"), Tuple.Create(8.0, "three")}
+                    DXPlayer.CurrentPosition = Due.Item1
+                    Fire(Forms.Form1, "LyricTimer_Tick")
+                    Assert.Equal(Due.Item2, Forms.Form1.Label1.Text)
+                Next
             End Sub)
     End Sub
 
