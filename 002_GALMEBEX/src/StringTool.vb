@@ -14,8 +14,8 @@ Public Class StringTool
 
     Private Sub MLBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MLBtn.Click
         If Me.MLText.Text <> "" Then
-            ' Only CrLf pairs are converted; a lone CR or LF stays in the text.
-            Me.MLResultText.Text = Me.MLText.Text.Replace(ControlChars.CrLf, "<BR>")
+            ' CrLf pairs first, then a lone LF, as Mono gives a typed line break; a lone CR stays in the text.
+            Me.MLResultText.Text = Me.MLText.Text.Replace(ControlChars.CrLf, "<BR>").Replace(ControlChars.Lf, "<BR>")
         End If
     End Sub
 

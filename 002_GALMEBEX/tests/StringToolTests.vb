@@ -14,9 +14,9 @@ Public Class StringToolTests
     Public Sub TheJoinerTurnsLineBreaksIntoBR()
         Run(Sub()
                 Forms.StringTool.Show()
-                Forms.StringTool.MLText.Text = "a" & vbCrLf & "b"
+                Forms.StringTool.MLText.Text = "a" & vbCrLf & "b" & vbLf & "c"
                 Press(Forms.StringTool.MLBtn)
-                Assert.Equal("a<BR>b", Forms.StringTool.MLResultText.Text)
+                Assert.Equal("a<BR>b<BR>c", Forms.StringTool.MLResultText.Text)
                 Forms.StringTool.Close()
             End Sub)
     End Sub
