@@ -16,10 +16,10 @@ Module TagRW
     Public Declare Function mp3infp_GetType Lib "mp3infp.dll" () As Integer
 
     ''' <summary>
-    ''' buf is ByRef and marshalled as an ANSI BSTR, so the library writes the value back into the
-    ''' caller's string.
+    ''' buf is ByRef and marshalled as an ANSI string pointer (Mono cannot marshal an ANSI BSTR), so
+    ''' the library stores a new string there and the value comes back in the caller's string.
     ''' </summary>
-    Public Declare Function mp3infp_GetValue Lib "mp3infp.dll" (ByVal szValueName As String, <MarshalAs(UnmanagedType.AnsiBStr)> ByRef buf As String) As Boolean
+    Public Declare Function mp3infp_GetValue Lib "mp3infp.dll" (ByVal szValueName As String, <MarshalAs(UnmanagedType.LPStr)> ByRef buf As String) As Boolean
 
     Public Declare Function mp3infp_mp3_GetTagType Lib "mp3infp.dll" Alias "mp3infp_mp3_GetTagType" () As Integer
 

@@ -85,10 +85,44 @@ Public Class CompanionTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Writes an MP3 of four silent frames with an ID3v1 tag after them and, when V2 is given, an
+    ''' ID3v2.3 tag before them; each tag is {title, artist}.
+    ''' </summary>
+    Private Shared Function Mp3(ByVal Name As String, ByVal V1 As String(), Optional ByVal V2 As String() = Nothing) As String
+        Dim FullName As String = Path.Combine(Folder, Name)
+        Using W As New BinaryWriter(File.Create(FullName))
+            If V2 IsNot Nothing Then
+                Dim Frames As New List(Of Byte)
+                For i As Integer = 0 To 1
+                    Dim Value As Byte() = Text.Encoding.Unicode.GetPreamble().Concat(Text.Encoding.Unicode.GetBytes(V2(i))).ToArray()
+                    Frames.AddRange(Text.Encoding.ASCII.GetBytes({"TIT2", "TPE1"}(i)))
+                    Frames.AddRange(New Byte() {0, 0, 0, CByte(Value.Length + 1), 0, 0, 1})
+                    Frames.AddRange(Value)
+                Next
+                W.Write(Text.Encoding.ASCII.GetBytes("ID3")) : W.Write(New Byte() {3, 0, 0, 0, 0, 0, CByte(Frames.Count)})
+                W.Write(Frames.ToArray())
+            End If
+            For i As Integer = 1 To 4
+                W.Write(New Byte() {&HFF, &HFB, &H90, 0}) : W.Write(New Byte(412) {})
+            Next
+            W.Write(Text.Encoding.ASCII.GetBytes("TAG" & V1(0).PadRight(30, Chr(0)) & V1(1).PadRight(95, Chr(0))))
+        End Using
+        Return FullName
+    End Function
+
     <Fact>
-    Public Sub WithTagsOnTheCaptionFallsBackToTheFileName()
+    Public Sub TagsShowInTheLabelAndWithID3InTheCaptionElseTheFileName()
         Run(Sub()
+                Dim Tagged As String = Mp3("tagged.mp3", {"V1 Title", "V1 Artist"}, {"海の歌", "Sea Singer"})
+                LoadMusic(Tagged)
+                Assert.Equal("Filename:tagged" & vbCrLf & "Title:海の歌" & vbCrLf & "Artist:Sea Singer", Forms.Form1.Label1.Text)
+                Assert.Equal("tagged", ShowFileProperty)
                 ID3 = True
+                LoadMusic(Tagged)
+                Assert.Equal("海の歌 - Sea Singer - QUATAREL-S1X", Forms.Form1.Text)
+                LoadMusic(Mp3("v1.mp3", {"V1 Title", "V1 Artist"}))
+                Assert.Equal("V1 Title - V1 Artist", ShowFileProperty)
                 LoadMusic(Track("untagged.wav", 2))
                 Assert.Equal("untagged - QUATAREL-S1X", Forms.Form1.Text)
                 Assert.Equal("Filename:untagged" & vbCrLf & "Title:" & vbCrLf & "Artist:", Forms.Form1.Label1.Text)
