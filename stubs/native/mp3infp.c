@@ -15,12 +15,9 @@ static char *loaded;
 
 int mp3infp_Load(int hWnd, const char *szFileName)
 {
-    FILE *file = fopen(szFileName, "rb");
     (void)hWnd;
     free(loaded);
     loaded = strdup(szFileName);
-    if (!file) return -1;
-    fclose(file);
     return 0;
 }
 
