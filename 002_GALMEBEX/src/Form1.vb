@@ -234,7 +234,8 @@ Partial Public Class Form1
 
     'readme.txtを開く
     Private Sub Readmetxtの表示ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Readmetxtの表示ToolStripMenuItem.Click
-        Process.Start("notepad.exe", GetAppPath() & "\readme.txt")
+        ' Built with this machine's separator: Mono splits the argument string as a shell does and drops a backslash.
+        Process.Start("notepad.exe", Path.Combine(GetAppPath(), "readme.txt"))
     End Sub
 
     'DPNXのあるフォルダを開く
