@@ -61,7 +61,7 @@ namespace QUATAREL_P1X
                 _ = Interaction.Shell($"explorer.exe {DownloadServer}{DownloadFile}", AppWinStyle.NormalFocus);
             }
 
-            var wc = new WebClient();
+            using var wc = new WebClient();
             Button1.Enabled = false;
             Button2.Enabled = false;
 
@@ -85,7 +85,7 @@ namespace QUATAREL_P1X
                 psi.Arguments = $"\"{GetAppPath()}\\dpnxpatch.cab\" -F:* \"{GetAppPath()}\"";
                 var proc = Process.Start(psi);
 
-                while (proc.StandardOutput.Peek() > -1)
+                while (!proc.StandardOutput.EndOfStream)
                 {
                     var line = proc.StandardOutput.ReadLine();
                     if (Operators.LikeString(line, "*\\*", CompareMethod.Binary))
@@ -94,6 +94,7 @@ namespace QUATAREL_P1X
                     }
                 }
                 proc.WaitForExit();
+                if (proc.ExitCode != 0) throw new InvalidDataException($"expand.exe: {proc.ExitCode}");
 
                 _ = ListBox1.Items.Add("最新版が適用されました。");
                 ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);

@@ -13,9 +13,13 @@
 
 static char *loaded;
 
+/* 0 when the file can be read; else a Windows error code, and the previous file stays loaded. */
 int mp3infp_Load(int hWnd, const char *szFileName)
 {
+    FILE *file = fopen(szFileName, "rb");
     (void)hWnd;
+    if (!file) return 2; /* ERROR_FILE_NOT_FOUND */
+    fclose(file);
     free(loaded);
     loaded = strdup(szFileName);
     return 0;
