@@ -7,7 +7,7 @@ Partial Public Class Form1
 
     '閉じる
     Private Sub 終了QToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了QToolStripMenuItem.Click
-        End
+        Me.Close()
     End Sub
 
     '開く
@@ -41,8 +41,8 @@ Partial Public Class Form1
                 Msg = CLng(Int(DXPlayer.Duration - DXPlayer.CurrentPosition)) \ 60
                 MsgNow = Int(DXPlayer.Duration - DXPlayer.CurrentPosition) Mod 60
 
-                WholeMin = CInt(DXPlayer.Duration) \ 60
-                WholeSec = CInt(DXPlayer.Duration) Mod 60
+                WholeMin = CLng(Int(DXPlayer.Duration)) \ 60
+                WholeSec = Int(DXPlayer.Duration) Mod 60
 
                 ' Only the seconds get a leading zero. Minutes are never padded, so 65 s shows as
                 ' "1:05" and 605 s as "10:05".
@@ -193,10 +193,10 @@ Partial Public Class Form1
             ' Each scan starts without offset, so a "delay:" line moves only the lines below it.
             LyricDelay = 0
             For i = 0 To LyricList.Items.Count - 1
-                If (LyricList.Items.Item(i).ToString Like "*;*") Then
+                If (LyricList.Items.Item(i).ToString Like "*;*") AndAlso IsNumeric(GetLeftSC(LyricList.Items.Item(i).ToString)) Then
                     s = LyricList.Items.Item(i).ToString.IndexOf(";")
-                    ' The text before ";" plus LyricDelay is converted to a Double. A non-numeric
-                    ' time throws, and the whole tick is abandoned.
+                    ' The text before ";" plus LyricDelay is converted to a Double. A line whose
+                    ' time is not numeric is skipped.
                     Delay = LyricList.Items.Item(i).ToString.Substring(0, s) + LyricDelay
                     ' The scan stops at the first line that is still in the future. This only
                     ' works if the lines are in ascending time order. A "delay:" line after that
@@ -404,8 +404,9 @@ Partial Public Class Form1
 
     '歌詞変更
     Private Sub Label1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.TextChanged
-        ' The font is rebuilt on every text change and keeps the current size. SPFontMode takes
-        ' priority over AIAA.
+        ' The font is rebuilt on every text change and keeps the current size; the old one is
+        ' disposed. SPFontMode takes priority over AIAA.
+        Dim OldFont As Font = Label1.Font
         If SPFontMode = True Then
             Label1.Font = New Font(LyricSPFont, Label1.Font.SizeInPoints)
         ElseIf AIAA = True Then
@@ -413,6 +414,7 @@ Partial Public Class Form1
         Else
             Label1.Font = New Font(LyricFont, Label1.Font.SizeInPoints)
         End If
+        OldFont.Dispose()
     End Sub
 
     Private Sub DPNX対応歌詞ツールToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DPNX対応歌詞ツールToolStripMenuItem.Click

@@ -82,7 +82,7 @@ Partial Class LyricChrCustomize
         Me.RepeatCheck.Name = "RepeatCheck"
         Me.RepeatCheck.Size = New System.Drawing.Size(280, 16)
         Me.RepeatCheck.TabIndex = 0
-        Me.RepeatCheck.Text = "曲の終わりで停止する"
+        Me.RepeatCheck.Text = "曲の終わりで最初から再生する"
         Me.RepeatCheck.UseVisualStyleBackColor = True
         '
         'T7XBootCheck

@@ -102,14 +102,17 @@ Public Class LyricWindow
         End If
 
         'ストリング描画
+        Dim Outline As New Pen(LyricColor1, CInt(LyricFontSize / 10))
+        Dim Fill As New SolidBrush(LyricColor2)
         e.Graphics.DrawPath( _
-                            New Pen(LyricColor1, CInt(LyricFontSize / 10)), _
+                            Outline, _
                             gp)
         ' The fill goes after the outline so it covers the stroke's inner half. Pen width is
         ' size/10, e.g. 24 gives 2.
         e.Graphics.FillPath( _
-                            New SolidBrush(LyricColor2), _
+                            Fill, _
                             gp)
+        Outline.Dispose() : Fill.Dispose() : gp.Dispose() : Align.Dispose()
         If Me.Size <> OldSize Then Me.Invalidate()
 
     End Sub

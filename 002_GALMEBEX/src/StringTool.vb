@@ -51,6 +51,8 @@ Public Class StringTool
         ' then "1.50;foo<BR>bar". Before either list is reached, both sides are empty, so the
         ' first entry is "0.00;<BR>".
         For tmpC = 0 To tmpB + 0.01 Step 0.01
+            ' Rounded to the tick, as each added 0.01 leaves the clock a little off it.
+            tmpC = Math.Round(tmpC, 2)
             ' The scan resumes one line before the last line reached and stops at the first later
             ' timestamp. Both lists must therefore be in ascending time order.
             For k = ListA To Me.LyricAList.Items.Count - 1

@@ -60,8 +60,10 @@ Module TagRW
         Dim Value As String = ""
         '結果を保存する為の変数
         Dim KEY As String
-        ' GetType and GetValue below read from this load.
+        ' GetType and GetValue below read from this load. A failed load (not 0) leaves the
+        ' previous file loaded, so nothing is read.
         result = mp3infp_Load(0, FN)
+        If result <> 0 Then Return ""
         'FN = プレイリストのファイル名（フルパス）
 
         FT = mp3infp_GetType()
@@ -122,6 +124,7 @@ Module TagRW
         '結果を保存する為の変数
         Dim KEY As String
         result = mp3infp_Load(0, FN)
+        If result <> 0 Then Return ""
         'FN = プレイリストのファイル名（フルパス）
 
         FT = mp3infp_GetType()

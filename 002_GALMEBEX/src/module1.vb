@@ -162,8 +162,9 @@ Module Module1
         Try
 
             ' A fixed wallpaper path wins over the random list, and Exit Sub skips the list
-            ' entirely.
+            ' entirely. Either way the previous picture is disposed first.
             If WallPaper <> "" Then
+                If Form1.PictureBox1.Image IsNot Nothing Then Form1.PictureBox1.Image.Dispose()
                 Form1.PictureBox1.Image = New System.Drawing.Bitmap(WallPaper)
                 Exit Sub
             End If
@@ -275,9 +276,9 @@ Module Module1
 
         End If
 
-        ' The track restarts from the beginning only when Repeat is False. When Repeat is True,
+        ' The track restarts from the beginning only when Repeat is True. When Repeat is False,
         ' playback just ends.
-        If Repeat = False Then
+        If Repeat = True Then
             DXPlayer.CurrentPosition = 0
             DXPlayer.Play()
         End If
@@ -419,8 +420,10 @@ Module Module1
             Dim Replace As String()
             For nef = 0 To LyricScriptArrayList.Count - 1
                 ' Each line needs a "<" with at least three characters after it. For "abc<xx>def",
-                ' "abc" is replaced by "def". Any further "<" pieces are ignored.
+                ' "abc" is replaced by "def". Any further "<" pieces are ignored. A line without
+                ' them, such as a blank one, or with nothing before the "<" is skipped.
                 Replace = LyricScriptArrayList(nef).ToString().Split("<")
+                If Replace.Length < 2 OrElse Replace(0) = "" OrElse Replace(1).Length < 3 Then Continue For
                 Replace(1) = Replace(1).Substring(3)
 
                 LyricSCReplaced = LyricSCReplaced.Replace(Replace(0), Replace(1))

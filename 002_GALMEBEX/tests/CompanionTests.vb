@@ -26,6 +26,10 @@ Public Class CompanionTests
                 CloseThePlayer()
                 Pump(500)
                 Assert.Equal(2, StubLog().Count(Function(l) l.StartsWith("QUATAREL-T7X.exe")))
+                ' The exit menu item closes the player the same way.
+                File.Delete(Path.Combine(Folder, "dpnxs.ini"))
+                ExpectClosing(Sub() Forms.Form1.終了QToolStripMenuItem.PerformClick())
+                Assert.True(File.Exists(Path.Combine(Folder, "dpnxs.ini")))
             End Sub)
     End Sub
 
@@ -125,6 +129,8 @@ Public Class CompanionTests
                 Assert.Equal("海の歌 - Sea Singer - QUATAREL-S1X", Forms.Form1.Text)
                 LoadMusic(Mp3("v1.mp3", {"V1 Title", "V1 Artist"}))
                 Assert.Equal("V1 Title - V1 Artist", ShowFileProperty)
+                ' A file that fails to load has no tags, not those of the file before it.
+                Assert.Equal({"", ""}, {getTagTitle(Path.Combine(Folder, "missing.mp3")), getTagArtist(Path.Combine(Folder, "missing.mp3"))})
                 LoadMusic(Track("untagged.wav", 2))
                 Assert.Equal("untagged - QUATAREL-S1X", Forms.Form1.Text)
                 Assert.Equal("Filename:untagged" & vbCrLf & "Title:" & vbCrLf & "Artist:", Forms.Form1.Label1.Text)

@@ -93,12 +93,13 @@ Public Class PlaybackTests
     End Sub
 
     <Fact>
-    Public Sub AtTheEndTheTrackStartsAgainUnlessRepeatIsSet()
+    Public Sub AtTheEndTheTrackStartsAgainOnlyWithRepeat()
         Run(Sub()
+                Repeat = True
                 LoadMusic(Track("short.wav", 1))
                 Pump(1300)
                 Assert.True(DXPlayer.Playing And DXPlayer.CurrentPosition < 0.5)
-                Repeat = True
+                Repeat = False
                 Pump(1200)
                 Assert.False(DXPlayer.Playing)
                 Assert.Equal(1, DXPlayer.CurrentPosition)
@@ -166,6 +167,9 @@ Public Class PlaybackTests
         LSON = False
         Assert.Equal("abc", LSReplace("abc"))
         LSON = True
+        Assert.Equal("ccc", LSReplace("abc"))
+        ' Lines without a rule, and a rule with nothing to find, change nothing.
+        LyricScriptArrayList.InsertRange(0, {"", "no rule", "a<b", "<to>x"})
         Assert.Equal("ccc", LSReplace("abc"))
         LSON = False
     End Sub
