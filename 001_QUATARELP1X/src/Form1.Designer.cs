@@ -30,7 +30,7 @@ namespace QUATAREL_P1X
 		{
 			FormClosing += new FormClosingEventHandler(Form1_FormClosing);
 			Shown += new EventHandler(Form1_Shown);
-			i = 0;
+			tickCount = 0;
 			InitializeComponent();
 		}
 

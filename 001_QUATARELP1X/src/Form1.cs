@@ -4,15 +4,13 @@ using System.IO;
 using System.Net;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 using static QUATAREL_P1X.Module1;
-using static Microsoft.VisualBasic.CompilerServices.Conversions;
 
 namespace QUATAREL_P1X
 {
 	public partial class Form1
 	{
-		private int i;
+		private int tickCount;
 
         private void Button1_Click(object sender, EventArgs e)
         {
@@ -28,26 +26,24 @@ namespace QUATAREL_P1X
                     _ = Interaction.Shell($"{GetAppPath()}\\QUATAREL-T7X.exe", AppWinStyle.NormalFocus);
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
             }
         }
 
         private void Form1_Shown(object sender, EventArgs e)
         {
             Timer1.Enabled = true;
-            i = 0;
+            tickCount = 0;
         }
 
         private void Timer1_Tick(object sender, EventArgs e)
         {
-            i = checked(i + 1);
-            if (i == 5)
+            tickCount++;
+            if (tickCount == 5)
             {
                 _ = ListBox1.Items.Add("QUATAREL-T7Xを終了していることを確認して、開始してください。");
-                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                ListBox1.SelectedIndex = ListBox1.Items.Count - 1;
                 Timer1.Enabled = false;
                 Button2.Enabled = true;
                 Button1.Enabled = true;
@@ -68,12 +64,12 @@ namespace QUATAREL_P1X
             try
             {
                 _ = ListBox1.Items.Add("最新データをダウンロードしています。");
-                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                ListBox1.SelectedIndex = ListBox1.Items.Count - 1;
                 ListBox1.Refresh();
                 wc.DownloadFile(DownloadServer + DownloadFile, GetAppPath() + "\\dpnxpatch.cab");
 
                 _ = ListBox1.Items.Add("最新データを展開しています。");
-                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                ListBox1.SelectedIndex = ListBox1.Items.Count - 1;
                 ListBox1.Refresh();
 
                 var psi = new ProcessStartInfo();
@@ -88,27 +84,25 @@ namespace QUATAREL_P1X
                 while (!proc.StandardOutput.EndOfStream)
                 {
                     var line = proc.StandardOutput.ReadLine();
-                    if (Operators.LikeString(line, "*\\*", CompareMethod.Binary))
+                    if (line.Contains("\\"))
                     {
-                        _ = ListBox1.Items.Add(line.Substring(checked(line.LastIndexOf("\\") + 1)));
+                        _ = ListBox1.Items.Add(line.Substring(line.LastIndexOf("\\") + 1));
                     }
                 }
                 proc.WaitForExit();
                 if (proc.ExitCode != 0) throw new InvalidDataException($"expand.exe: {proc.ExitCode}");
 
                 _ = ListBox1.Items.Add("最新版が適用されました。");
-                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                ListBox1.SelectedIndex = ListBox1.Items.Count - 1;
                 CheckBox1.Checked = true;
                 CheckBox1.Enabled = true;
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(ex);
                 _ = ListBox1.Items.Add("最新版の適用に失敗しました。");
-                ListBox1.SelectedIndex = checked(ListBox1.Items.Count - 1);
+                ListBox1.SelectedIndex = ListBox1.Items.Count - 1;
                 CheckBox1.Checked = false;
                 Button2.Enabled = true;
-                ProjectData.ClearProjectError();
             }
 
             Button1.Enabled = true;

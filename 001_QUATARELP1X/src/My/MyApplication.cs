@@ -29,10 +29,8 @@ namespace QUATAREL_P1X.My
             {
                 IO.File.Delete(Module1.GetAppPath() + "\\dpnxpatch.cab");
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(ex);
-                ProjectData.ClearProjectError();
             }
         }
 
@@ -45,12 +43,10 @@ namespace QUATAREL_P1X.My
                 Module1.DownloadServer = Module1.Loadini[0].ToString();
                 Module1.DownloadFile = Module1.Loadini[1].ToString();
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(ex);
                 Module1.DownloadServer = "http://update-server.example/quatarel/";
                 Module1.DownloadFile = "dpnxpatch.cab";
-                ProjectData.ClearProjectError();
             }
         }
 
