@@ -33,8 +33,7 @@ Module TagRW
     Public Const MP3INFP_FILE_APE As Integer = 8
 
     ''' <summary>
-    ''' These are bit flags combined in the GetTagType result and tested with And. The literals 2
-    ''' and 1 below are ID3V2 and ID3V1.
+    ''' These are bit flags combined in the GetTagType result and tested with And.
     ''' </summary>
     Public Const MP3INFP_HAS_MP3_ID3V1 As Short = 1
     Public Const MP3INFP_HAS_MP3_ID3V2 As Short = 2
@@ -53,7 +52,6 @@ Module TagRW
         'ファイル名が dpnxプレイリスト再生時にフルパスで読み込めない可能性
         '参照と変数に別々に入れかえてみたところうまくいった。理由不明。
 
-        Dim r As Boolean
         Dim result As Short
         Dim FT As Integer
         Dim Tag As Integer
@@ -68,24 +66,24 @@ Module TagRW
 
         FT = mp3infp_GetType()
         'ファイルタイプを取得する。
-        If FT = 0 Then
+        If FT = MP3INFP_FILE_UNKNOWN Then
             Return ""
             '認識しないファイルタイプ。何もせず終了。
-        ElseIf FT = 1 Then
+        ElseIf FT = MP3INFP_FILE_MP3 Then
             'mp3のタグを取得する
             Tag = mp3infp_mp3_GetTagType()
             '取得できたタグの種類を得る。
-            If (Tag And 2) Then
+            If (Tag And MP3INFP_HAS_MP3_ID3V2) Then
                 '取得できたタグの種類に ID3v2 があれば、
                 KEY = "INAM_v2"
                 '取得したいデータの名前を指定する。
-                r = mp3infp_GetValue(KEY, Value)
+                mp3infp_GetValue(KEY, Value)
                 '指定したバリューを取得する。文字列でもバイナリでも良い。
-            ElseIf (Tag And 1) Then
+            ElseIf (Tag And MP3INFP_HAS_MP3_ID3V1) Then
                 '取得できたタグの種類に ID3v1 があれば、
                 KEY = "INAM_v1"
                 '取得したいデータの名前を指定する。
-                r = mp3infp_GetValue(KEY, Value)
+                mp3infp_GetValue(KEY, Value)
                 '指定したバリューを取得する。文字列でもバイナリでも良い。
             Else
                 'タグが得られなかった場合は、何もせず終了。
@@ -95,7 +93,7 @@ Module TagRW
             'MP3以外のファイルは、各フォーマットに共通するキーを指定して、バリューを取得する。
             KEY = "INAM"
             '取得したいデータの名前を指定する。
-            r = mp3infp_GetValue(KEY, Value)
+            mp3infp_GetValue(KEY, Value)
             '指定したバリューを取得する。文字列でもバイナリでも良い。
         End If
 
@@ -116,7 +114,6 @@ Module TagRW
         'ファイル名が dpnxプレイリスト再生時にフルパスで読み込めない可能性
         '参照と変数に別々に入れかえてみたところうまくいった。理由不明。
 
-        Dim r As Boolean
         Dim result As Short
         Dim FT As Integer
         Dim Tag As Integer
@@ -129,24 +126,24 @@ Module TagRW
 
         FT = mp3infp_GetType()
         'ファイルタイプを取得する。
-        If FT = 0 Then
+        If FT = MP3INFP_FILE_UNKNOWN Then
             Return ""
             '認識しないファイルタイプ。何もせず終了。
-        ElseIf FT = 1 Then
+        ElseIf FT = MP3INFP_FILE_MP3 Then
             'mp3のタグを取得する
             Tag = mp3infp_mp3_GetTagType()
             '取得できたタグの種類を得る。
-            If (Tag And 2) Then
+            If (Tag And MP3INFP_HAS_MP3_ID3V2) Then
                 '取得できたタグの種類に ID3v2 があれば、
                 KEY = "IART_v2"
                 '取得したいデータの名前を指定する。
-                r = mp3infp_GetValue(KEY, Value)
+                mp3infp_GetValue(KEY, Value)
                 '指定したバリューを取得する。文字列でもバイナリでも良い。
-            ElseIf (Tag And 1) Then
+            ElseIf (Tag And MP3INFP_HAS_MP3_ID3V1) Then
                 '取得できたタグの種類に ID3v1 があれば、
                 KEY = "IART_v1"
                 '取得したいデータの名前を指定する。
-                r = mp3infp_GetValue(KEY, Value)
+                mp3infp_GetValue(KEY, Value)
                 '指定したバリューを取得する。文字列でもバイナリでも良い。
             Else
                 'タグが得られなかった場合は、何もせず終了。
@@ -156,7 +153,7 @@ Module TagRW
             'MP3以外のファイルは、各フォーマットに共通するキーを指定して、バリューを取得する。
             KEY = "IART"
             '取得したいデータの名前を指定する。
-            r = mp3infp_GetValue(KEY, Value)
+            mp3infp_GetValue(KEY, Value)
             '指定したバリューを取得する。文字列でもバイナリでも良い。
         End If
 
