@@ -23,26 +23,26 @@ Public Class StringTool
     Private Sub UnionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnionButton.Click
         If Me.LyricAList.Items.Count = 0 Or Me.LyricBList.Items.Count = 0 Then Exit Sub
         Dim i As Integer, k As Integer
-        Dim tmp1 As String, tmp2 As String
-        Dim tmpA As Double, tmpB As Double, tmpC As Double
-        Dim ListA As Integer = 0, ListB As Integer = 0
-        tmp1 = ""
-        tmp2 = ""
-        Dim OL As New ArrayList()
-        tmpA = 0
-        tmpB = 0
+        Dim TextA As String, TextB As String
+        Dim LineTime As Double, LastTime As Double, Clock As Double
+        Dim ResumeA As Integer = 0, ResumeB As Integer = 0
+        TextA = ""
+        TextB = ""
+        Dim UnionLines As New ArrayList()
+        LineTime = 0
+        LastTime = 0
         ' Finds the largest timestamp across both lists; it bounds the clock loop below.
         ' Timestamps are parsed with CDbl in the current culture, and a non-numeric time throws.
         For i = 0 To Me.LyricAList.Items.Count - 1
             If Me.LyricAList.Items.Item(i).ToString.Contains(";") Then
-                tmpA = CDbl(Me.GetLeftSC(Me.LyricAList.Items.Item(i).ToString))
-                If tmpB < tmpA Then tmpB = tmpA
+                LineTime = CDbl(Me.GetLeftSC(Me.LyricAList.Items.Item(i).ToString))
+                If LastTime < LineTime Then LastTime = LineTime
             End If
         Next i
         For i = 0 To Me.LyricBList.Items.Count - 1
             If Me.LyricBList.Items.Item(i).ToString.Contains(";") Then
-                tmpA = CDbl(Me.GetLeftSC(Me.LyricBList.Items.Item(i).ToString))
-                If tmpB < tmpA Then tmpB = tmpA
+                LineTime = CDbl(Me.GetLeftSC(Me.LyricBList.Items.Item(i).ToString))
+                If LastTime < LineTime Then LastTime = LineTime
             End If
         Next i
         ' Walks a clock from 0 to the latest timestamp plus one tick, in 0.01 s steps. Each tick
@@ -50,51 +50,51 @@ Public Class StringTool
         ' or before the tick. For example, A "1.00;foo" and B "1.50;bar" give "1.00;foo<BR>" and
         ' then "1.50;foo<BR>bar". Before either list is reached, both sides are empty, so the
         ' first entry is "0.00;<BR>".
-        For tmpC = 0 To tmpB + 0.01 Step 0.01
+        For Clock = 0 To LastTime + 0.01 Step 0.01
             ' Rounded to the tick, as each added 0.01 leaves the clock a little off it.
-            tmpC = Math.Round(tmpC, 2)
+            Clock = Math.Round(Clock, 2)
             ' The scan resumes one line before the last line reached and stops at the first later
             ' timestamp. Both lists must therefore be in ascending time order.
-            For k = ListA To Me.LyricAList.Items.Count - 1
+            For k = ResumeA To Me.LyricAList.Items.Count - 1
                 ' No ";" check is made here. GetLeftSC relies on the drop handlers having kept
                 ' only lines that contain ";".
-                If tmpC >= CDbl(Me.GetLeftSC(Me.LyricAList.Items.Item(k).ToString)) Then
-                    tmp1 = Me.GetRightSC(Me.LyricAList.Items.Item(k).ToString)
+                If Clock >= CDbl(Me.GetLeftSC(Me.LyricAList.Items.Item(k).ToString)) Then
+                    TextA = Me.GetRightSC(Me.LyricAList.Items.Item(k).ToString)
                     If k <> 0 Then
-                        ListA = k - 1
+                        ResumeA = k - 1
                     Else
-                        ListA = k
+                        ResumeA = k
                     End If
                 Else : Exit For
                 End If
             Next k
-            For l As Integer = ListB To Me.LyricBList.Items.Count - 1
-                If tmpC >= CDbl(Me.GetLeftSC(Me.LyricBList.Items.Item(l).ToString)) Then
-                    tmp2 = Me.GetRightSC(Me.LyricBList.Items.Item(l).ToString)
+            For l As Integer = ResumeB To Me.LyricBList.Items.Count - 1
+                If Clock >= CDbl(Me.GetLeftSC(Me.LyricBList.Items.Item(l).ToString)) Then
+                    TextB = Me.GetRightSC(Me.LyricBList.Items.Item(l).ToString)
                     If l <> 0 Then
-                        ListB = l - 1
+                        ResumeB = l - 1
                     Else
-                        ListB = l
+                        ResumeB = l
                     End If
                 Else : Exit For
                 End If
             Next l
-            Dim noto As String = CStr(tmpC.ToString("0.00")) & ";" & tmp1 & Me.ComboBox1.Text & tmp2
+            Dim Entry As String = Clock.ToString("0.00") & ";" & TextA & Me.ComboBox1.Text & TextB
 
-            If OL.Count = 0 Then
-                OL.Add(noto)
+            If UnionLines.Count = 0 Then
+                UnionLines.Add(Entry)
             Else
                 ' A tick is kept only when its text differs from the previous entry, so the output
                 ' has one line per change. Under Option Compare Text, texts that differ only in
                 ' case count as equal and are dropped.
-                If Me.GetRightSC(OL.Item(OL.Count - 1).ToString) <> Me.GetRightSC(noto) Then
-                    OL.Add(noto)
+                If Me.GetRightSC(UnionLines.Item(UnionLines.Count - 1).ToString) <> Me.GetRightSC(Entry) Then
+                    UnionLines.Add(Entry)
                 End If
             End If
-        Next tmpC
-        If OL.Count = 0 Then Exit Sub
+        Next Clock
+        If UnionLines.Count = 0 Then Exit Sub
         Me.LyricUnionList.Items.Clear()
-        Me.LyricUnionList.Items.AddRange(OL.ToArray)
+        Me.LyricUnionList.Items.AddRange(UnionLines.ToArray)
     End Sub
 
     Private Sub LyricAList_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles LyricAList.DragDrop
@@ -275,7 +275,7 @@ Public Class StringTool
     Private Sub AnimeGenBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnimeGenBtn.Click
         If Me.AnimeFromText.Text = "" Then Exit Sub
         Dim i As Integer, j As Integer
-        Dim tmp1 As String, tmp2 As String, tmp4 As String, tmp6 As String
+        Dim Frame As String
         Me.AnimeResultText.Text = ""
         Select Case Me.AnimeSelect.SelectedIndex
             ' "abc" gives "", "a", "ab", "abc": Length+1 lines, the first one empty.
@@ -296,41 +296,41 @@ Public Class StringTool
             ' ab", "abc".
             Case 2
                 For i = 0 To Me.AnimeFromText.Text.Length
-                    tmp1 = Me.AnimeFromText.Text.Substring(0, i)
+                    Frame = Me.AnimeFromText.Text.Substring(0, i)
                     For j = 1 To Me.AnimeFromText.Text.Length - i
-                        tmp1 = " " & tmp1
+                        Frame = " " & Frame
                     Next j
-                    Me.AnimeResultText.Text &= tmp1 & ControlChars.CrLf
+                    Me.AnimeResultText.Text &= Frame & ControlChars.CrLf
                 Next i
             ' Same as case 2, but pads with full-width spaces so the width matches full-width
             ' characters.
             Case 3
                 For i = 0 To Me.AnimeFromText.Text.Length
-                    tmp2 = Me.AnimeFromText.Text.Substring(0, i)
+                    Frame = Me.AnimeFromText.Text.Substring(0, i)
                     For j = 1 To Me.AnimeFromText.Text.Length - i
-                        tmp2 = "　" & tmp2
+                        Frame = "　" & Frame
                     Next j
-                    Me.AnimeResultText.Text &= tmp2 & ControlChars.CrLf
+                    Me.AnimeResultText.Text &= Frame & ControlChars.CrLf
                 Next i
             ' Starts with the whole text, then replaces leading characters with spaces: "abc", "
             ' bc", "  c", "   ".
             Case 4
                 Me.AnimeResultText.Text = Me.AnimeFromText.Text & ControlChars.CrLf
                 For i = 1 To Me.AnimeFromText.Text.Length
-                    tmp4 = Me.AnimeFromText.Text.Substring(i)
+                    Frame = Me.AnimeFromText.Text.Substring(i)
                     For j = 1 To i
-                        tmp4 = " " & tmp4
+                        Frame = " " & Frame
                     Next j
-                    Me.AnimeResultText.Text &= tmp4 & ControlChars.CrLf
+                    Me.AnimeResultText.Text &= Frame & ControlChars.CrLf
                 Next i
             Case 5
                 Me.AnimeResultText.Text = Me.AnimeFromText.Text & ControlChars.CrLf
                 For i = 1 To Me.AnimeFromText.Text.Length
-                    tmp6 = Me.AnimeFromText.Text.Substring(i)
+                    Frame = Me.AnimeFromText.Text.Substring(i)
                     For j = 1 To i
-                        tmp6 = "　" & tmp6
+                        Frame = "　" & Frame
                     Next j
-                    Me.AnimeResultText.Text &= tmp6 & ControlChars.CrLf
+                    Me.AnimeResultText.Text &= Frame & ControlChars.CrLf
                 Next i
             ' Drops one leading character per line: "abc", "bc", "c", "".
             Case 6
@@ -351,8 +351,8 @@ Public Class StringTool
     Private Sub TimeAddCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeAddCalc.Click
         ' At least three lines are needed before anything is assigned.
         If Me.TimeText.Lines.Length <= 2 Then Exit Sub
-        Dim TimeAddTmp As Double, TmpTime As Double
-        Dim TmpResult As String = "", ii As Integer
+        Dim Interval As Double, LineTime As Double
+        Dim Result As String = "", i As Integer
         If Me.TimeEndMode.Checked = True Then
             If Me.TimeStart.Value >= Me.TimeEnd.Value Then
                 MsgBox("開始時間が終了時間より遅いので出来ません", MsgBoxStyle.OkOnly, "エラー")
@@ -361,25 +361,25 @@ Public Class StringTool
             ' Spreads the range so the first line lands on the start time and the last on the end
             ' time. For example, 0 to 10 over 5 lines gives steps of 2.5, written "000.00",
             ' "002.50" … "010.00".
-            TimeAddTmp = CDbl((Me.TimeEnd.Value - Me.TimeStart.Value) / (Me.TimeText.Lines.Length - 1))
+            Interval = CDbl((Me.TimeEnd.Value - Me.TimeStart.Value) / (Me.TimeText.Lines.Length - 1))
         Else
-            TimeAddTmp = CDbl(Me.TimeAdd.Value)
+            Interval = CDbl(Me.TimeAdd.Value)
         End If
-        For ii = 0 To Me.TimeText.Lines.Length - 1
-            TmpTime = CDbl(Me.TimeStart.Value) + TimeAddTmp * ii
+        For i = 0 To Me.TimeText.Lines.Length - 1
+            LineTime = CDbl(Me.TimeStart.Value) + Interval * i
             ' An existing "time;" prefix is replaced. Everything from the first ";" onward is
             ' kept.
-            If Me.TimeText.Lines(ii).Contains(";") = True Then
-                TmpResult &= TmpTime.ToString("000.00") & _
-                        Me.TimeText.Lines(ii).Substring(Me.TimeText.Lines(ii).IndexOf(";"c))
+            If Me.TimeText.Lines(i).Contains(";") = True Then
+                Result &= LineTime.ToString("000.00") & _
+                        Me.TimeText.Lines(i).Substring(Me.TimeText.Lines(i).IndexOf(";"c))
             Else
-                TmpResult &= TmpTime.ToString("000.00") & ";" & Me.TimeText.Lines(ii)
+                Result &= LineTime.ToString("000.00") & ";" & Me.TimeText.Lines(i)
             End If
             ' No line break follows the last line, unlike FadeBtn's output, which ends every frame
             ' with CrLf.
-            If ii <> Me.TimeText.Lines.Length - 1 Then TmpResult &= ControlChars.CrLf
-        Next ii
-        Me.TimeText.Text = TmpResult
+            If i <> Me.TimeText.Lines.Length - 1 Then Result &= ControlChars.CrLf
+        Next i
+        Me.TimeText.Text = Result
     End Sub
 
     Private Sub NoteLoadBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoteLoadBtn.Click
@@ -434,84 +434,84 @@ Public Class StringTool
 
     Private Sub FadeBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadeBtn.Click
         If Me.FadeText.Text = "" Then Exit Sub
-        Dim OL As String = "", tmp As String, tmpnum As Double, tmpstr As String, tmplast As String, i As Integer, j As Integer
-        Dim tmptime As Double
-        Dim OArray As New ArrayList()
-        OArray.AddRange(Me.FadeText.Lines)
+        Dim Result As String = "", LineText As String, LineTime As Double, Frame As String, LastText As String, i As Integer, j As Integer
+        Dim FrameTime As Double
+        Dim TimedLines As New ArrayList()
+        TimedLines.AddRange(Me.FadeText.Lines)
         ' Keeps only lines containing ";" and walks backwards, so RemoveAt never shifts a line
         ' that is still to be checked.
-        For i = OArray.Count - 1 To 0 Step -1
-            If OArray.Item(i).ToString Like "*;*" Then
+        For i = TimedLines.Count - 1 To 0 Step -1
+            If TimedLines.Item(i).ToString Like "*;*" Then
             Else
-                OArray.RemoveAt(i)
+                TimedLines.RemoveAt(i)
             End If
         Next i
-        If OArray.Count < 2 Then Exit Sub
+        If TimedLines.Count < 2 Then Exit Sub
         ' Each line becomes Length+1 frames, spaced FadeCount seconds apart from the line's own
         ' time. Frame j shows the first j characters followed by FadeChr, and the last frame shows
         ' the whole text. With 0.30: "10.00;ab" gives "010.00;♪", "010.30;a♪", "010.60;ab". Frames
         ' are not limited by the next line's time.
-        For i = 0 To OArray.Count - 1
-            tmp = Me.GetRightSC(OArray.Item(i).ToString())
-            tmpnum = CDbl(Me.GetLeftSC(OArray.Item(i).ToString()))
+        For i = 0 To TimedLines.Count - 1
+            LineText = Me.GetRightSC(TimedLines.Item(i).ToString())
+            LineTime = CDbl(Me.GetLeftSC(TimedLines.Item(i).ToString()))
             ' In blend mode the new text overwrites the previous line's text, with FadeChr as the
             ' cursor. The previous line is empty for the first line.
             If Me.FadeBlend.Checked = True Then
                 If i = 0 Then
-                    tmplast = ""
+                    LastText = ""
                 Else
-                    tmplast = Me.GetRightSC(OArray.Item(i - 1).ToString())
+                    LastText = Me.GetRightSC(TimedLines.Item(i - 1).ToString())
                 End If
-                If tmp.Length >= tmplast.Length Then
-                    For j = 0 To tmp.Length
-                        tmptime = tmpnum + CDec(j) * Me.FadeCount.Value
-                        tmpstr = tmptime.ToString("000.00") & ";"
-                        If j <> tmp.Length Then
-                            If j + 1 <= tmplast.Length - 1 Then
-                                tmpstr &= tmp.Substring(0, j) & Me.FadeChr.Text & tmplast.Substring(j + 1)
+                If LineText.Length >= LastText.Length Then
+                    For j = 0 To LineText.Length
+                        FrameTime = LineTime + CDec(j) * Me.FadeCount.Value
+                        Frame = FrameTime.ToString("000.00") & ";"
+                        If j <> LineText.Length Then
+                            If j + 1 <= LastText.Length - 1 Then
+                                Frame &= LineText.Substring(0, j) & Me.FadeChr.Text & LastText.Substring(j + 1)
                             Else
-                                tmpstr &= tmp.Substring(0, j) & Me.FadeChr.Text
+                                Frame &= LineText.Substring(0, j) & Me.FadeChr.Text
                             End If
                         Else
-                            tmpstr &= tmp
+                            Frame &= LineText
                         End If
-                        OL &= tmpstr & ControlChars.CrLf
+                        Result &= Frame & ControlChars.CrLf
                     Next j
                 Else
-                    For j = 0 To tmplast.Length
-                        tmptime = tmpnum + CDec(j) * Me.FadeCount.Value
-                        tmpstr = tmptime.ToString("000.00") & ";"
-                        If j <> tmplast.Length Then
-                            If j <= tmp.Length Then
-                                tmpstr &= tmp.Substring(0, j) & Me.FadeChr.Text & tmplast.Substring(j + 1)
+                    For j = 0 To LastText.Length
+                        FrameTime = LineTime + CDec(j) * Me.FadeCount.Value
+                        Frame = FrameTime.ToString("000.00") & ";"
+                        If j <> LastText.Length Then
+                            If j <= LineText.Length Then
+                                Frame &= LineText.Substring(0, j) & Me.FadeChr.Text & LastText.Substring(j + 1)
                             Else
-                                tmpstr &= tmp
-                                For k As Integer = 0 To j - tmp.Length - 1
-                                    tmpstr &= "　"
+                                Frame &= LineText
+                                For k As Integer = 0 To j - LineText.Length - 1
+                                    Frame &= "　"
                                 Next k
-                                tmpstr &= Me.FadeChr.Text
+                                Frame &= Me.FadeChr.Text
                             End If
                         Else
-                            tmpstr &= tmp
+                            Frame &= LineText
                         End If
-                        OL &= tmpstr & ControlChars.CrLf
+                        Result &= Frame & ControlChars.CrLf
                     Next j
                 End If
             Else
-                For j = 0 To tmp.Length
-                    tmptime = tmpnum + CDec(j) * Me.FadeCount.Value
-                    tmpstr = tmptime.ToString("000.00") & ";"
-                    If j <> tmp.Length Then
-                        tmpstr &= tmp.Substring(0, j) & Me.FadeChr.Text
+                For j = 0 To LineText.Length
+                    FrameTime = LineTime + CDec(j) * Me.FadeCount.Value
+                    Frame = FrameTime.ToString("000.00") & ";"
+                    If j <> LineText.Length Then
+                        Frame &= LineText.Substring(0, j) & Me.FadeChr.Text
                     Else
-                        tmpstr &= tmp
+                        Frame &= LineText
                     End If
-                    OL &= tmpstr & ControlChars.CrLf
+                    Result &= Frame & ControlChars.CrLf
                 Next j
             End If
         Next i
 
-        Me.FadeText.Text = OL
+        Me.FadeText.Text = Result
     End Sub
 
     Private Sub Notepad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Notepad.KeyDown
