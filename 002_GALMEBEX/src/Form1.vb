@@ -22,11 +22,11 @@ Partial Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Nothing is loaded while NowFilename is empty, so the display keeps its last text.
         If NowFilename = "" Then Exit Sub
-        Dim Msg As String
-        Dim MsgNow As String
+        Dim NowMin As String
+        Dim NowSec As String
         Dim WholeMin As String
         Dim WholeSec As String
-        Dim MsgOver As String
+        Dim TimeText As String
 
         ' A zero Duration or a missing DXPlayer throws; the exception is swallowed and this tick
         ' is skipped.
@@ -37,31 +37,31 @@ Partial Public Class Form1
             '時間を表示する
             If TimeMODE = True Then
                 ' Remaining-time mode. The results are stored in String variables so Len can test
-                ' the digit count below. For example, 200 s left gives Msg "3" and MsgNow "20".
-                Msg = CLng(Int(DXPlayer.Duration - DXPlayer.CurrentPosition)) \ 60
-                MsgNow = Int(DXPlayer.Duration - DXPlayer.CurrentPosition) Mod 60
+                ' the digit count below. For example, 200 s left gives NowMin "3" and NowSec "20".
+                NowMin = CLng(Int(DXPlayer.Duration - DXPlayer.CurrentPosition)) \ 60
+                NowSec = Int(DXPlayer.Duration - DXPlayer.CurrentPosition) Mod 60
 
                 WholeMin = CLng(Int(DXPlayer.Duration)) \ 60
                 WholeSec = Int(DXPlayer.Duration) Mod 60
 
                 ' Only the seconds get a leading zero. Minutes are never padded, so 65 s shows as
                 ' "1:05" and 605 s as "10:05".
-                If Len(MsgNow) = 1 Then MsgNow = "0" & MsgNow
+                If Len(NowSec) = 1 Then NowSec = "0" & NowSec
                 If Len(WholeSec) = 1 Then WholeSec = "0" & WholeSec
-                MsgOver = "-" & Msg & ":" & MsgNow & " / " & WholeMin & ":" & WholeSec
-                TimeLabel.Text = MsgOver
+                TimeText = "-" & NowMin & ":" & NowSec & " / " & WholeMin & ":" & WholeSec
+                TimeLabel.Text = TimeText
             Else
                 ' Elapsed-time mode. Int truncates, so 59.9 s still shows "0:59".
-                Msg = CLng(Int(DXPlayer.CurrentPosition)) \ 60
-                MsgNow = Int(DXPlayer.CurrentPosition) Mod 60
+                NowMin = CLng(Int(DXPlayer.CurrentPosition)) \ 60
+                NowSec = Int(DXPlayer.CurrentPosition) Mod 60
 
                 WholeMin = CLng(Int(DXPlayer.Duration)) \ 60
                 WholeSec = Int(DXPlayer.Duration) Mod 60
 
-                If Len(MsgNow) = 1 Then MsgNow = "0" & MsgNow
+                If Len(NowSec) = 1 Then NowSec = "0" & NowSec
                 If Len(WholeSec) = 1 Then WholeSec = "0" & WholeSec
-                MsgOver = Msg & ":" & MsgNow & " / " & WholeMin & ":" & WholeSec
-                TimeLabel.Text = MsgOver
+                TimeText = NowMin & ":" & NowSec & " / " & WholeMin & ":" & WholeSec
+                TimeLabel.Text = TimeText
             End If
         Catch ex As Exception
 
@@ -183,7 +183,7 @@ Partial Public Class Form1
     Private Sub LyricTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LyricTimer.Tick
         ' A lyric line is "seconds;text" and a delay line is "delay:value". Under Option Compare
         ' Text the Like tests ignore case, so "Delay:" matches too.
-        Dim Delay As Double
+        Dim LineTime As Double
         Dim i As Integer
         Dim Num As Integer
         Dim s As Integer
@@ -197,11 +197,11 @@ Partial Public Class Form1
                     s = LyricList.Items.Item(i).ToString.IndexOf(";")
                     ' The text before ";" plus LyricDelay is converted to a Double. A line whose
                     ' time is not numeric is skipped.
-                    Delay = LyricList.Items.Item(i).ToString.Substring(0, s) + LyricDelay
+                    LineTime = LyricList.Items.Item(i).ToString.Substring(0, s) + LyricDelay
                     ' The scan stops at the first line that is still in the future. This only
                     ' works if the lines are in ascending time order. A "delay:" line after that
                     ' point is not read on this tick.
-                    If DXPlayer.CurrentPosition >= Delay Then
+                    If DXPlayer.CurrentPosition >= LineTime Then
                         Num = i
                     Else
                         Exit For

@@ -2,7 +2,6 @@ Imports System.Windows.Forms.Form
 
 Public Class LyricWindow
 
-    Private Labels() As Label
     Private mousePoint As Point
 
     Public Sub New()

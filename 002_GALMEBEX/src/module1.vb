@@ -71,7 +71,7 @@ Module Module1
     Public STCFilename, STCTitle, STCArtist, SKN3Re1, SKN3Re2, SKN3Play1, SKN3Play2, SKN3Stop1, SKN3Stop2, SKN3Ff1, SKN3Ff2, SKN3Next1, SKN3Next2 As String
     Public SKN4UNITDFLTCLR As Color
     Public SKN4UNITDFLTIMG As Image
-    Public Function GetAppPath() As String 'exe¼επΈΆ
+    Public Function GetAppPath() As String
         GetAppPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
     End Function
 
@@ -314,32 +314,32 @@ Module Module1
     End Sub
 
     Public Sub LoadtoArray(ByVal Filename As String, ByRef Array As ArrayList)
-        Dim LoadSTR As String
+        Dim Line As String
         ' All settings, script and lyric files are read and written with code page 932
         ' (Shift_JIS).
-        Dim LoadSTRR As New System.IO.StreamReader(Filename, System.Text.Encoding.GetEncoding(932))
+        Dim Reader As New System.IO.StreamReader(Filename, System.Text.Encoding.GetEncoding(932))
         ' The list is cleared only after the reader opens, so a missing file leaves its old
         ' contents untouched.
         Array.Clear()
 
-        Do While LoadSTRR.Peek() > -1
-            LoadSTR = LoadSTRR.ReadLine()
-            Array.Add(LoadSTR)
+        Do While Reader.Peek() > -1
+            Line = Reader.ReadLine()
+            Array.Add(Line)
         Loop
 
-        LoadSTRR.Close()
+        Reader.Close()
     End Sub
 
     Public Sub SavefromArray(ByVal Filename As String, ByRef Array As ArrayList)
         ' False means the file is overwritten, not appended to.
-        Dim bnfg As New System.IO.StreamWriter(Filename, False, System.Text.Encoding.GetEncoding(932))
+        Dim Writer As New System.IO.StreamWriter(Filename, False, System.Text.Encoding.GetEncoding(932))
         Dim I As Integer
 
         For I = 0 To Array.Count - 1
-            bnfg.WriteLine(Array(I).ToString)
+            Writer.WriteLine(Array(I).ToString)
         Next
 
-        bnfg.Close()
+        Writer.Close()
     End Sub
 
     Public Sub PlayBtn()
@@ -416,13 +416,13 @@ Module Module1
 
         ' Rules are applied in file order, so a later rule sees the output of earlier ones.
         If LyricScriptArrayList.Count >= 1 And LSON = True Then
-            Dim nef As Integer
+            Dim i As Integer
             Dim Replace As String()
-            For nef = 0 To LyricScriptArrayList.Count - 1
+            For i = 0 To LyricScriptArrayList.Count - 1
                 ' Each line needs a "<" with at least three characters after it. For "abc<xx>def",
                 ' "abc" is replaced by "def". Any further "<" pieces are ignored. A line without
                 ' them, such as a blank one, or with nothing before the "<" is skipped.
-                Replace = LyricScriptArrayList(nef).ToString().Split("<")
+                Replace = LyricScriptArrayList(i).ToString().Split("<")
                 If Replace.Length < 2 OrElse Replace(0) = "" OrElse Replace(1).Length < 3 Then Continue For
                 Replace(1) = Replace(1).Substring(3)
 

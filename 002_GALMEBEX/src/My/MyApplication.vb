@@ -50,21 +50,21 @@ Namespace My
                 ' An unquoted path with spaces arrives split, so the pieces are rejoined with
                 ' single spaces. For example, "C:\My" and "Music\a.mp3" become "C:\My
                 ' Music\a.mp3".
-                Dim deli As String = e.CommandLine(0)
+                Dim JoinedPath As String = e.CommandLine(0)
                 For i = 1 To e.CommandLine.Count - 1
-                    deli &= " " & e.CommandLine(i)
+                    JoinedPath &= " " & e.CommandLine(i)
                 Next
 
-                If deli Like "*.lrc" Then
+                If JoinedPath Like "*.lrc" Then
                     Lyric.ListBox1.Items.Clear()
-                    Dim sr As StreamReader = New StreamReader(deli, Text.Encoding.GetEncoding(932))
+                    Dim sr As StreamReader = New StreamReader(JoinedPath, Text.Encoding.GetEncoding(932))
                     While sr.Peek > -1
                         Lyric.ListBox1.Items.Add(sr.ReadLine)
                     End While
                     sr.Close()
                     Lyric.LyricReady.Checked = True
                 Else
-                    LoadMusic(deli)
+                    LoadMusic(JoinedPath)
                 End If
             End If
 
@@ -90,21 +90,21 @@ Namespace My
                 End If
             ElseIf e.CommandLine.Count > 1 Then
                 Dim i As Integer
-                Dim deli As String = e.CommandLine(0)
+                Dim JoinedPath As String = e.CommandLine(0)
                 For i = 1 To e.CommandLine.Count - 1
-                    deli &= " " & e.CommandLine(i)
+                    JoinedPath &= " " & e.CommandLine(i)
                 Next
 
-                If deli Like "*.lrc" Then
+                If JoinedPath Like "*.lrc" Then
                     Lyric.ListBox1.Items.Clear()
-                    Dim sr As StreamReader = New StreamReader(deli, Text.Encoding.GetEncoding(932))
+                    Dim sr As StreamReader = New StreamReader(JoinedPath, Text.Encoding.GetEncoding(932))
                     While sr.Peek > -1
                         Lyric.ListBox1.Items.Add(sr.ReadLine)
                     End While
                     sr.Close()
                     Lyric.LyricReady.Checked = True
                 Else
-                    LoadMusic(deli)
+                    LoadMusic(JoinedPath)
                 End If
             End If
         End Sub
