@@ -172,7 +172,7 @@ ListEnd:
                 If i = ListBox1.Items.Count - 1 Then
                     StringTool.Notepad.Text += ListBox1.Items.Item(i).ToString
                 Else
-                    StringTool.Notepad.Text += ListBox1.Items.Item(i).ToString & Chr(13) & Chr(10)
+                    StringTool.Notepad.Text += ListBox1.Items.Item(i).ToString & vbCrLf
                 End If
             Next
             StringTool.Show()

@@ -1,7 +1,7 @@
 using System.ComponentModel;
 using System.Diagnostics;
 using System.Windows.Forms;
-using Microsoft.VisualBasic.ApplicationServices; using Microsoft.VisualBasic.CompilerServices; using Microsoft.VisualBasic.Devices; using QUATAREL_P1X.My; using static Microsoft.VisualBasic.CompilerServices.Conversions;
+using Microsoft.VisualBasic.Devices;
 
 namespace QUATAREL_P1X.My
 {
